@@ -5,7 +5,10 @@ Public Class SmartTTSForm
     Private Voice As SpeechLib.SpVoice
 
     Private Sub PlayButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlayButton.Click
-        ' Each click makes a new voice, so Pause and Resume reach only the latest one.
+        ' Each click stops the earlier voice and makes a new one, so Pause and Resume reach the one speaking.
+        If Voice IsNot Nothing Then
+            Voice.Speak(String.Empty, SpeechVoiceSpeakFlags.SVSFlagsAsync Or SpeechVoiceSpeakFlags.SVSFPurgeBeforeSpeak)
+        End If
         Voice = New SpVoice
         ' Async returns at once, keeping the form responsive while speech plays.
         Voice.Speak(SmartTTSTextBox.Text, SpeechVoiceSpeakFlags.SVSFlagsAsync)

@@ -60,6 +60,18 @@ Public Class SmartTTSFormTests
     End Sub
 
     <Fact>
+    Public Sub PlayAgainStopsTheEarlierVoiceWhileItSpeaks()
+        Using MainForm As Form = ShowMainForm()
+            Find(MainForm, "SmartTTSTextBox").Text = "one two three"
+            Find(MainForm, "PlayButton").PerformClick()
+            WaitForWords(1)
+            Find(MainForm, "SmartTTSTextBox").Text = "four five"
+            Find(MainForm, "PlayButton").PerformClick()
+            Assert.Equal({"one", "four", "five"}, WaitForWords(3))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub PauseHoldsTheWordsLeftAndResumeSpeaksThem()
         Using MainForm As Form = ShowMainForm()
             Find(MainForm, "SmartTTSTextBox").Text = "one two three"
